@@ -1,0 +1,43 @@
+Imports System.Threading
+Imports System.Windows.Forms
+Imports Xunit
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Starts the program once, as its start does (My.Application.Run, on a thread of its own), and
+''' runs each test's steps on that thread, where the program's default form instances live.
+''' </summary>
+Module App
+    Private mainForm As Form
+
+    ' The program's default form instances; read them only inside Run's steps.
+    ReadOnly Property Forms As Global.MelraTia.My.MyProject.MyForms
+        Get
+            Return Global.MelraTia.My.MyProject.Forms
+        End Get
+    End Property
+
+    Function Run(Of T)(ByVal steps As Func(Of T)) As T
+        If mainForm Is Nothing Then
+            Dim ready As New ManualResetEvent(False)
+            Dim ui As New Thread(Sub()
+                                     AddHandler Application.Idle, Sub() ready.Set()
+                                     Global.MelraTia.My.MyProject.Application.Run(New String() {})
+                                 End Sub)
+            ui.IsBackground = True
+            ui.SetApartmentState(ApartmentState.STA)
+            ui.Start()
+            ready.WaitOne()
+            mainForm = Application.OpenForms(0)
+        End If
+        Return CType(mainForm.Invoke(steps), T)
+    End Function
+
+    Sub Run(ByVal steps As Action)
+        Run(Function() As Object
+                steps()
+                Return Nothing
+            End Function)
+    End Sub
+End Module
