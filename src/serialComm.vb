@@ -85,6 +85,7 @@ Friend Class serialComm
     End Sub
 
     Sub serialCommInit()
+        addCommPortList()
         If portChoice.Items.Count > 0 Then ' avoid FAIL if no COM port
             portChoice.SelectedIndex = 0
         End If

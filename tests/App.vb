@@ -1,3 +1,4 @@
+Imports System.Reflection
 Imports System.Threading
 Imports System.Windows.Forms
 Imports Xunit
@@ -33,6 +34,18 @@ Module App
         End If
         Return CType(mainForm.Invoke(steps), T)
     End Function
+
+    ' The serial port on which start.sh serves the device stand-in.
+    ReadOnly Property StandInPort As String
+        Get
+            Return Environment.GetEnvironmentVariable("MELRATIA_PORT")
+        End Get
+    End Property
+
+    ' Raises a control's event as the user's key or mouse would, through its On<event> method.
+    Sub Raise(ByVal target As Control, ByVal onEvent As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod(onEvent, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, New Object() {e})
+    End Sub
 
     Sub Run(ByVal steps As Action)
         Run(Function() As Object

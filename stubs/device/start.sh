@@ -6,7 +6,8 @@
 # Usage: stubs/device/start.sh COMMAND [ARG...]
 set -eu
 here=$(cd "$(dirname "$0")" && pwd)
-port=${MELRATIA_PORT:-/dev/ttyACM0}
+export MELRATIA_PORT=${MELRATIA_PORT:-/dev/ttyACM0}
+port=$MELRATIA_PORT
 id=${MELRATIA_DEVICE_ID:-01}
 device=$(mktemp -u /tmp/melratia-device.XXXXXX)
 
