@@ -42,6 +42,14 @@ Module App
         End Get
     End Property
 
+    ' Sends a framed command to the stand-in through the program's serial layer, addressed to the
+    ' ID that it answers IR* with, and returns the reply.
+    Function Device(ByVal cmd As String) As String
+        Dim serial = Forms.serialComm
+        Dim id As Short = CShort("&H" & Mid(serial.sendCommand("IR*"), 3, 2))
+        Return serial.sendCommand(serial.appendFCS(id, cmd))
+    End Function
+
     ' Raises a control's event as the user's key or mouse would, through its On<event> method.
     Sub Raise(ByVal target As Control, ByVal onEvent As String, ByVal e As EventArgs)
         GetType(Control).GetMethod(onEvent, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, New Object() {e})
