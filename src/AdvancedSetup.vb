@@ -175,6 +175,10 @@ e_1:
         mOccOnMax.Text = convInt2Float10th(data)
 
         retval = sendCommand(serialComm.appendFCS(setAddress, "RXI001001"))
+        If retval = "" Then
+            noResponseMessage()
+            GoTo e_0
+        End If
         instr_Renamed = Mid(retval, 7, 4)
         data = CShort(Str(Val("&h" & instr_Renamed)))
         mForceManualDuration.Text = Str(data)
@@ -269,7 +273,7 @@ e_0:
         Dim i As Short
         Dim instr_Renamed As Object
         Dim setAddress As Short
-        Dim data As Short
+        Dim data As Integer
         Dim ln As Short
         Dim low_Renamed As Short
 
@@ -363,8 +367,7 @@ e_0:
 
         cmd = "WXI000C01"
         Try
-            ' Assigning the Single to the Short rounds it, so "12.6" is sent as 13. A value
-            ' outside the Short range throws and is caught below.
+            ' Assigning the Single to the Integer rounds it, so "12.6" is sent as 13.
             data = Convert.ToSingle(mNoRTCSWDly.Text)
             If data < 0 Or data > 32767 Then
                 displayErrorMessage("Manual On Countdown timer settings invalid.")
@@ -384,6 +387,10 @@ e_0:
         cmd = cmd & htoa4(data)
 
         retval = sendCommand(serialComm.appendFCS(setAddress, cmd))
+        If retval.Length < 4 Then
+            noResponseMessage()
+            GoTo e_0
+        End If
 
         cmd = "WXI001001"
         Try
@@ -405,6 +412,10 @@ e_0:
         cmd = cmd & htoa4(data)
 
         retval = sendCommand(serialComm.appendFCS(setAddress, cmd))
+        If retval.Length < 4 Then
+            noResponseMessage()
+            GoTo e_0
+        End If
 
         cmd = "WXI005B01"
         data = convFloat10thStr2Int(mManualDimMin.Text)
@@ -414,6 +425,10 @@ e_0:
         End If
         cmd = cmd & htoa4(data)
         retval = sendCommand(serialComm.appendFCS(setAddress, cmd))
+        If retval.Length < 4 Then
+            noResponseMessage()
+            GoTo e_0
+        End If
 
         cmd = "WXI005D01"
         If mOccOnMinLux.Text = minLuxStr1 Then
@@ -431,6 +446,10 @@ e_0:
 
         cmd = cmd & htoa4(data)
         retval = sendCommand(serialComm.appendFCS(setAddress, cmd))
+        If retval.Length < 4 Then
+            noResponseMessage()
+            GoTo e_0
+        End If
 
         cmd = "WXI005F01"
         data = convFloat10thStr2Int(mOccOnMax.Text)
@@ -440,11 +459,19 @@ e_0:
         End If
         cmd = cmd & htoa4(data)
         retval = sendCommand(serialComm.appendFCS(setAddress, cmd))
+        If retval.Length < 4 Then
+            noResponseMessage()
+            GoTo e_0
+        End If
 
 
-        ' This is sent only after every group above has been written. Its reply is not checked.
+        ' This is sent only after every group above has been written.
         cmd = "Wb0413FF"
         retval = sendCommand(serialComm.appendFCS(setAddress, cmd))
+        If retval.Length < 4 Then
+            noResponseMessage()
+            GoTo e_0
+        End If
 
         displayMessage("Setup Data Stored to Device")
 e_0:
@@ -538,6 +565,7 @@ e_0:
         ' time in the message above.
         For i = 1 To 100
             System.Threading.Thread.Sleep(100)
+            System.Windows.Forms.Application.DoEvents()
             retval = sendCommand(serialComm.appendFCS(setAddress, "RV$1"))
             If (retval.Length) > 10 Then
                 Dim mesg As String
@@ -547,6 +575,10 @@ e_0:
                 displayMessage(mesg)
             End If
             retval = sendCommand(serialComm.appendFCS(setAddress, "RR02"))
+            If retval = "" Then
+                noResponseMessage()
+                GoTo e_0
+            End If
             ' Characters 6 and 7 of the reply are read as one hex status byte.
             instr_Renamed = Mid(retval, 6, 2)
 

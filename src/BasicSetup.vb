@@ -387,7 +387,7 @@ Friend Class BasicSetup
 		Dim id As Short
 		Dim lenString As Object
 		Dim attempts As Short
-		Dim data As Short
+		Dim data As Integer
 		
 		If commport.Text = "No USB" Then
 			displayErrorMessage("Serial Port Not Found")
@@ -429,10 +429,8 @@ Friend Class BasicSetup
 		
 		
 		Try
-			' Values above 32767 overflow the Short assignment and are caught below, giving the
-			' same range message.
 			data = System.Convert.ToSingle(mHoldingTime.Text)
-			If data < 0 Then
+			If data < 0 Or data > 32767 Then
 				displayErrorMessage("Holding Delay should be 0 to 32767s")
 				Exit Sub
 			End If
@@ -443,6 +441,10 @@ Friend Class BasicSetup
 		cmd = cmd & htoa4(data)
 		 'OnUpdateHoldingTime
 		respCmd = sendCommand(serialComm.appendFCS(id, cmd))
+		If respCmd = "" Then
+			noResponseMessage()
+			Exit Sub
+		End If
 		
 		
 		cmd = "WXI000302"
@@ -465,6 +467,10 @@ Friend Class BasicSetup
 		End If
 		cmd = cmd & htoa4(data)
 		respCmd = sendCommand(serialComm.appendFCS(id, cmd))
+		If respCmd = "" Then
+			noResponseMessage()
+			Exit Sub
+		End If
 		
 		' Harvesting is written as 55AA for on and 0000 for off.
 		cmd = "WXI000B01"
@@ -474,6 +480,10 @@ Friend Class BasicSetup
 			cmd = cmd & "0000"
 		End If
 		respCmd = sendCommand(serialComm.appendFCS(id, cmd))
+		If respCmd = "" Then
+			noResponseMessage()
+			Exit Sub
+		End If
 		
 		cmd = "WXI000D01"
 		Try
@@ -499,6 +509,10 @@ Friend Class BasicSetup
 		End If
 		cmd = cmd & htoa4(data)
 		respCmd = sendCommand(serialComm.appendFCS(id, cmd))
+		If respCmd = "" Then
+			noResponseMessage()
+			Exit Sub
+		End If
 		
 		cmd = "WXI000F01"
 		data = convFloat10thStr2Int((mNoRTCVacancyLevel.Text))
@@ -510,6 +524,10 @@ Friend Class BasicSetup
 		End If
 		cmd = cmd & htoa4(data)
 		respCmd = sendCommand(serialComm.appendFCS(id, cmd))
+		If respCmd = "" Then
+			noResponseMessage()
+			Exit Sub
+		End If
 		
 		
 		cmd = "WXI001201"
@@ -520,12 +538,24 @@ Friend Class BasicSetup
 		End If
 		cmd = cmd & htoa4(data)
 		respCmd = sendCommand(serialComm.appendFCS(id, cmd))
+		If respCmd = "" Then
+			noResponseMessage()
+			Exit Sub
+		End If
 		
 		cmd = "WXI0062010001"
 		respCmd = sendCommand(serialComm.appendFCS(id, cmd))
+		If respCmd = "" Then
+			noResponseMessage()
+			Exit Sub
+		End If
 		
 		cmd = "Wb0413FF"
 		respCmd = sendCommand(serialComm.appendFCS(id, cmd))
+		If respCmd = "" Then
+			noResponseMessage()
+			Exit Sub
+		End If
 		
 		displayMessage("Setup Data Stored to Device")
 		

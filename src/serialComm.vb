@@ -114,6 +114,7 @@ Friend Class serialComm
 
         If SerialPort1.IsOpen Then Exit Sub
 
+        On Error GoTo FAIL
         SerialPort1.BaudRate = baudChoice.SelectedItem
 
         ' The mapping is by index, so it must match the None, Even, Odd order of parityChoice.
@@ -137,7 +138,6 @@ Friend Class serialComm
         ' reads.
         SerialPort1.ReadTimeout = timeOutBox.Text
 
-        On Error GoTo FAIL
         SerialPort1.Open()
         appendlnResponse(portChoice.SelectedItem & ": Open at " & baudChoice.SelectedItem)
         With Me
@@ -177,6 +177,7 @@ Friend Class serialComm
     End Function
 
     Function sendCommand(ByRef cmd As String) As String
+        On Error GoTo FAIL
         If SerialPort1.IsOpen = False Then
             openCommPort()
         End If
@@ -198,7 +199,6 @@ Friend Class serialComm
             SerialPort1.Write(cmd & vbCr)
         End If
 
-        On Error GoTo FAIL
         getResponse()
         Return (responseText)
 

@@ -35,6 +35,9 @@ Public Class AdvancedSetupTests
                     Assert.Equal({"95.0", "8.0", "50.0", "2.00", "0.25", "45", "900", "12.0", "0=Disabled", "60.0"}, _
                         {advanced.mMaxBrightness.Text, advanced.mDaylightDimMin.Text, advanced.mIndicatorMaxBright.Text, advanced.mP_Term.Text, advanced.mI_Term.Text, _
                          Trim(advanced.mNoRTCSWDly.Text), Trim(advanced.mForceManualDuration.Text), advanced.mManualDimMin.Text, advanced.mOccOnMinLux.Text, advanced.mOccOnMax.Text})
+
+                    App.LoseFrames("RXI001001", Sub() advanced.retrieveButton.PerformClick())
+                    Assert.Equal("No Response from Device!", advanced.messageLabel.Text)
                 End Sub)
     End Sub
 
@@ -65,6 +68,9 @@ Public Class AdvancedSetupTests
                     words = App.Device("RXI005B05")
                     Assert.Equal("00C8 0000 02BC", String.Join(" ", Mid(words, 7, 4), Mid(words, 15, 4), Mid(words, 23, 4)))
 
+                    App.LoseFrames("WXI000C01", Sub() advanced.updateButton.PerformClick())
+                    Assert.Equal("No Response from Device!", advanced.messageLabel.Text)
+
                     advanced.mMaxBrightness.Text = "5.0"
                     advanced.mManualDimMin.Text = "30.0"
                     advanced.updateButton.PerformClick()
@@ -83,6 +89,9 @@ Public Class AdvancedSetupTests
                     advanced.CalibrateButton.PerformClick()
                     Assert.Contains("Calibrating, 3 steps left", shown)
                     Assert.Equal("PID Calibration Completed", advanced.messageLabel.Text)
+
+                    App.LoseFrames("RR02", Sub() advanced.CalibrateButton.PerformClick())
+                    Assert.Equal("No Response from Device!", advanced.messageLabel.Text)
                 End Sub)
     End Sub
 End Class

@@ -55,6 +55,42 @@ Module App
         GetType(Control).GetMethod(onEvent, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, New Object() {e})
     End Sub
 
+    ' Runs the steps on a line that loses every frame holding cmd on its way to the device, so that
+    ' the device does not answer it.
+    Sub LoseFrames(ByVal cmd As String, ByVal steps As Action)
+        Dim port = Forms.serialComm.SerialPort1
+        Dim intact = port.Encoding
+        port.Encoding = New LossyLine With {.Lost = cmd}
+        Try
+            steps()
+        Finally
+            port.Encoding = intact
+        End Try
+    End Sub
+
+    Private Class LossyLine
+        Inherits System.Text.ASCIIEncoding
+        Public Lost As String
+
+        Public Overrides Function GetBytes(ByVal s As String) As Byte()
+            If InStr(s, Lost) > 0 Then Return New Byte() {}
+            Return MyBase.GetBytes(s)
+        End Function
+    End Class
+
+    ' Runs the steps and answers the message box that they show, as the user does with a button.
+    Sub Answer(ByVal button As DialogResult, ByVal steps As Action)
+        Dim timer As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   For Each box As Form In New ArrayList(Application.OpenForms)
+                                       If box.Modal Then box.DialogResult = button
+                                   Next
+                               End Sub
+        timer.Start()
+        steps()
+        timer.Dispose()
+    End Sub
+
     Sub Run(ByVal steps As Action)
         Run(Function() As Object
                 steps()

@@ -59,6 +59,9 @@ Public Class BasicSetupTests
                     Assert.Equal("012C005A", Mid(App.Device("RXI005902"), 7, 8))
                     Assert.Equal("0001", Mid(App.Device("RXI006201"), 7, 4))
 
+                    App.LoseFrames("WXI000302", Sub() basic.updateButton.PerformClick())
+                    Assert.Equal("No Response from Device!", basic.messageLabel.Text)
+
                     basic.mFadeOnTime.Text = ""
                     basic.updateButton.PerformClick()
                     Assert.Equal("Fade-On Time should be 0.01-19.99", basic.messageLabel.Text)

@@ -32,6 +32,12 @@ Public Class SerialCommTests
                     App.Raise(serial.commandString, "OnKeyPress", New KeyPressEventArgs(Chr(13)))
                     Assert.EndsWith("(Warning: No Response from Device)" & vbCrLf, serial.responseBox.Text)
 
+                    serial.closePort.PerformClick()
+                    serial.timeOutBox.Text = ""
+                    App.Answer(DialogResult.OK, Sub() App.Raise(serial.commandString, "OnKeyPress", New KeyPressEventArgs(Chr(13))))
+                    Assert.EndsWith("(Warning: No Response from Device)" & vbCrLf, serial.responseBox.Text)
+                    serial.timeOutBox.Text = "500"
+
                     serial.clearButton.PerformClick()
                     Assert.Equal("", serial.responseBox.Text)
 
