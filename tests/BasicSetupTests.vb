@@ -113,6 +113,14 @@ Public Class BasicSetupTests
     End Sub
 
     <Fact>
+    Sub QuitAnsweredNoKeepsTheProgramRunning()
+        App.Run(Sub()
+                    App.Answer(DialogResult.No, Sub() App.Forms.BasicSetup.exitButton.PerformClick())
+                    Assert.True(App.Forms.BasicSetup.Visible)
+                End Sub)
+    End Sub
+
+    <Fact>
     Sub NoPortAndNoAnswerShowTheirMessages()
         App.Run(Sub()
                     Dim basic = App.Forms.BasicSetup
