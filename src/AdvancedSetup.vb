@@ -42,7 +42,7 @@ Friend Class AdvancedSetup
         Me.Hide()
         BasicSetup.Show()
     End Sub
-    Private Sub AdvConfig_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CloseButton.Click
+    Private Sub CloseButton_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CloseButton.Click
 
         Me.Hide()
         BasicSetup.Show()
@@ -600,7 +600,7 @@ e_0:
     ''' This runs on Leave, not on every keystroke. A typed "0" is shown as minLuxStr1 so that it
     ''' survives the round trip.
     ''' </summary>
-    Private Sub mOccOnMinLux_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles mOccOnMinLux.Leave
+    Private Sub mOccOnMinLux_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles mOccOnMinLux.Leave
         If mOccOnMinLux.Text = "0" Then
             mOccOnMinLux.Text = minLuxStr1
         End If

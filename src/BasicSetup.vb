@@ -8,7 +8,7 @@ Friend Class BasicSetup
 	
 	Private isError As Boolean
 	
-	Private Sub BasicConfig_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+	Private Sub BasicSetup_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		
 		displayCommport()
 		mProfileSpinner.SelectedIndex = 0
@@ -36,7 +36,7 @@ Friend Class BasicSetup
 	''' Answering No cancels the close. Otherwise AdvancedSetup is closed and End stops the whole
 	''' application.
 	''' </summary>
-	Private Sub BasicConfig_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+	Private Sub BasicSetup_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 		
 		If MsgBox("Are you sure you want to quit?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Unload Test") = MsgBoxResult.No Then
 			eventArgs.Cancel = True
@@ -662,7 +662,7 @@ Friend Class BasicSetup
 	''' The device is written only on mouse release. Scroll just mirrors the value into the text
 	''' box, so dragging does not send a command per tick.
 	''' </summary>
-	Private Sub TrackBar1_MouseUp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles workBrightnessSlider.MouseUp
+	Private Sub workBrightnessSlider_MouseUp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles workBrightnessSlider.MouseUp
 		blankMessage()
 		mUserSetLevel.Text = workBrightnessSlider.Value
 		setNewBrightness()
