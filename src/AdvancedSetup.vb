@@ -85,10 +85,10 @@ Friend Class AdvancedSetup
 
         Dim retval As String
         Dim i As Short
-        Dim instr_Renamed As String
+        Dim field As String
         Dim data As Short
 
-        Dim setAddress As Short
+        Dim address As Short
 
         ' When the port text reads "No USB", the method stops before trying to open the port.
         If commport.Text = "No USB" Then
@@ -107,16 +107,16 @@ Friend Class AdvancedSetup
         ' pair in characters 3 and 4. For example, "IR1F" gives 31.
         For i = 1 To 3
             retval = serialComm.sendCommand("IR*")
-            instr_Renamed = Mid(retval, 1, 2)
-            If instr_Renamed = "IR" Then
-                setAddress = CShort(Str(Val("&h" & (Mid(retval, 3, 2)))))
+            field = Mid(retval, 1, 2)
+            If field = "IR" Then
+                address = CShort(Str(Val("&h" & (Mid(retval, 3, 2)))))
                 GoTo e_1
             End If
         Next i
         noResponseMessage()
         GoTo e_0
 e_1:
-        retval = sendCommand(serialComm.appendFCS(setAddress, "RXI00010C"))
+        retval = sendCommand(serialComm.appendFCS(address, "RXI00010C"))
         If retval = "" Then
             noResponseMessage()
             GoTo e_0
@@ -124,44 +124,44 @@ e_1:
 
         ' Each value is a 4-digit hex word at a fixed position in the reply. The words that are
         ' not read are skipped.
-        instr_Renamed = Mid(retval, 7, 4)
-        data = CShort(Str(Val("&h" & instr_Renamed)))
+        field = Mid(retval, 7, 4)
+        data = CShort(Str(Val("&h" & field)))
         mMaxBrightness.Text = convInt2Float10th(data)
 
-        instr_Renamed = Mid(retval, 11, 4)
-        data = CShort(Str(Val("&h" & instr_Renamed)))
+        field = Mid(retval, 11, 4)
+        data = CShort(Str(Val("&h" & field)))
         mDaylightDimMin.Text = convInt2Float10th(data)
 
-        instr_Renamed = Mid(retval, 23, 4)
-        data = CShort(Str(Val("&h" & instr_Renamed)))
+        field = Mid(retval, 23, 4)
+        data = CShort(Str(Val("&h" & field)))
         mIndicatorMaxBright.Text = convInt2Float10th(data)
 
-        instr_Renamed = Mid(retval, 35, 4)
-        data = CShort(Str(Val("&h" & instr_Renamed)))
+        field = Mid(retval, 35, 4)
+        data = CShort(Str(Val("&h" & field)))
         mP_Term.Text = convInt2Float100th(data)
 
-        instr_Renamed = Mid(retval, 39, 4)
-        data = CShort(Str(Val("&h" & instr_Renamed)))
+        field = Mid(retval, 39, 4)
+        data = CShort(Str(Val("&h" & field)))
         mI_Term.Text = convInt2Float100th(data)
 
-        instr_Renamed = Mid(retval, 51, 4)
-        data = CShort(Str(Val("&h" & instr_Renamed)))
+        field = Mid(retval, 51, 4)
+        data = CShort(Str(Val("&h" & field)))
         ' Str adds a leading space for values that are not negative, so 30 is shown as " 30".
         mNoRTCSWDly.Text = Str(data)
 
 
-        retval = sendCommand(serialComm.appendFCS(setAddress, "RXI005B06"))
+        retval = sendCommand(serialComm.appendFCS(address, "RXI005B06"))
         If retval = "" Then
             noResponseMessage()
             GoTo e_0
         End If
 
-        instr_Renamed = Mid(retval, 7, 4)
-        data = CShort(Str(Val("&h" & instr_Renamed)))
+        field = Mid(retval, 7, 4)
+        data = CShort(Str(Val("&h" & field)))
         mManualDimMin.Text = convInt2Float10th(data)
 
-        instr_Renamed = Mid(retval, 15, 4)
-        data = CShort(Str(Val("&h" & instr_Renamed)))
+        field = Mid(retval, 15, 4)
+        data = CShort(Str(Val("&h" & field)))
         ' A stored 0 is shown as minLuxStr1. updateParameters turns that text back into 0.
         If data = 0 Then
             mOccOnMinLux.Text = minLuxStr1
@@ -170,17 +170,17 @@ e_1:
         End If
 
 
-        instr_Renamed = Mid(retval, 23, 4)
-        data = CShort(Str(Val("&h" & instr_Renamed)))
+        field = Mid(retval, 23, 4)
+        data = CShort(Str(Val("&h" & field)))
         mOccOnMax.Text = convInt2Float10th(data)
 
-        retval = sendCommand(serialComm.appendFCS(setAddress, "RXI001001"))
+        retval = sendCommand(serialComm.appendFCS(address, "RXI001001"))
         If retval = "" Then
             noResponseMessage()
             GoTo e_0
         End If
-        instr_Renamed = Mid(retval, 7, 4)
-        data = CShort(Str(Val("&h" & instr_Renamed)))
+        field = Mid(retval, 7, 4)
+        data = CShort(Str(Val("&h" & field)))
         mForceManualDuration.Text = Str(data)
 
         displayMessage("Successfully Retrieved Setup Data")
@@ -203,28 +203,28 @@ e_0:
         convInt2Float100th = Result
     End Function
     Function getHexString2(ByRef data As Short)
-        Dim hexStr As String, hexval2 As Short
+        Dim hexStr As String, hexLen As Short
 
         hexStr = Hex(data)
-        hexval2 = CShort(Len(hexStr))
+        hexLen = CShort(Len(hexStr))
 
 
         ' Pads a single hex digit to two. For example, 10 becomes "0A".
-        If (hexval2 = 1) Then
+        If (hexLen = 1) Then
             hexStr = "0" & hexStr
         End If
         getHexString2 = hexStr
     End Function
     Function htoa4(ByRef data As Short)
-        Dim hexStr As String, hexval2 As Short, i As Object
+        Dim hexStr As String, hexLen As Short, i As Object
 
         hexStr = Hex(data)
-        hexval2 = CShort(Len(hexStr))
+        hexLen = CShort(Len(hexStr))
 
 
         ' Pads to at least four hex digits. For example, 255 becomes "FF" and then "00FF". Longer
         ' strings are left unchanged.
-        For i = hexval2 To 3
+        For i = hexLen To 3
             hexStr = "0" & hexStr
         Next i
         htoa4 = hexStr
@@ -269,13 +269,13 @@ e_0:
     Sub updateParameters()
 
         Dim retval, cmd As String
-        Dim msdata As Short
+        Dim high As Short
         Dim i As Short
-        Dim instr_Renamed As Object
-        Dim setAddress As Short
+        Dim field As Object
+        Dim address As Short
         Dim data As Integer
-        Dim ln As Short
-        Dim low_Renamed As Short
+        Dim medium As Short
+        Dim low As Short
 
         If serialComm.openCommPort = False Then
             GoTo e_0
@@ -286,9 +286,9 @@ e_0:
 
         For i = 1 To 3
             retval = serialComm.sendCommand("IR*")
-            instr_Renamed = Mid(retval, 1, 2)
-            If instr_Renamed = "IR" Then
-                setAddress = CShort(Str(Val("&h" & (Mid(retval, 3, 2)))))
+            field = Mid(retval, 1, 2)
+            If field = "IR" Then
+                address = CShort(Str(Val("&h" & (Mid(retval, 3, 2)))))
                 Exit For
             End If
         Next i
@@ -317,7 +317,7 @@ e_0:
         cmd = cmd & htoa4(data)
 
 
-        retval = sendCommand(serialComm.appendFCS(setAddress, cmd))
+        retval = sendCommand(serialComm.appendFCS(address, cmd))
         If retval.Length < 4 Then
             noResponseMessage()
             GoTo e_0
@@ -334,15 +334,15 @@ e_0:
         End If
 
 
-        msdata = data
+        high = data
 
         ' Assigning a Double to a Short rounds to the nearest whole number. So 500 sends 500, 167
         ' and 50, and 1000 sends 1000, 333 and 100.
-        ln = data / 3
+        medium = data / 3
 
-        low_Renamed = data / 10
+        low = data / 10
 
-        cmd = cmd & htoa4(msdata) & htoa4(ln) & htoa4(low_Renamed)
+        cmd = cmd & htoa4(high) & htoa4(medium) & htoa4(low)
 
 
         data = convFloat100thStr2Int(mP_Term.Text)
@@ -359,7 +359,7 @@ e_0:
         End If
         cmd = cmd & htoa4(data)
 
-        retval = sendCommand(serialComm.appendFCS(setAddress, cmd))
+        retval = sendCommand(serialComm.appendFCS(address, cmd))
         If retval.Length < 4 Then
             noResponseMessage()
             GoTo e_0
@@ -386,7 +386,7 @@ e_0:
 
         cmd = cmd & htoa4(data)
 
-        retval = sendCommand(serialComm.appendFCS(setAddress, cmd))
+        retval = sendCommand(serialComm.appendFCS(address, cmd))
         If retval.Length < 4 Then
             noResponseMessage()
             GoTo e_0
@@ -411,7 +411,7 @@ e_0:
 
         cmd = cmd & htoa4(data)
 
-        retval = sendCommand(serialComm.appendFCS(setAddress, cmd))
+        retval = sendCommand(serialComm.appendFCS(address, cmd))
         If retval.Length < 4 Then
             noResponseMessage()
             GoTo e_0
@@ -424,7 +424,7 @@ e_0:
             GoTo e_0
         End If
         cmd = cmd & htoa4(data)
-        retval = sendCommand(serialComm.appendFCS(setAddress, cmd))
+        retval = sendCommand(serialComm.appendFCS(address, cmd))
         If retval.Length < 4 Then
             noResponseMessage()
             GoTo e_0
@@ -445,7 +445,7 @@ e_0:
         End If
 
         cmd = cmd & htoa4(data)
-        retval = sendCommand(serialComm.appendFCS(setAddress, cmd))
+        retval = sendCommand(serialComm.appendFCS(address, cmd))
         If retval.Length < 4 Then
             noResponseMessage()
             GoTo e_0
@@ -458,7 +458,7 @@ e_0:
             GoTo e_0
         End If
         cmd = cmd & htoa4(data)
-        retval = sendCommand(serialComm.appendFCS(setAddress, cmd))
+        retval = sendCommand(serialComm.appendFCS(address, cmd))
         If retval.Length < 4 Then
             noResponseMessage()
             GoTo e_0
@@ -467,7 +467,7 @@ e_0:
 
         ' This is sent only after every group above has been written.
         cmd = "Wb0413FF"
-        retval = sendCommand(serialComm.appendFCS(setAddress, cmd))
+        retval = sendCommand(serialComm.appendFCS(address, cmd))
         If retval.Length < 4 Then
             noResponseMessage()
             GoTo e_0
@@ -528,9 +528,9 @@ e_0:
         Dim retval As String
         Dim i As Short
         Dim cmd As String
-        Dim instr_Renamed As Object
+        Dim field As Object
         Dim data As Short
-        Dim setAddress As Short
+        Dim address As Short
 
 
         If commport.Text = "No USB" Then
@@ -546,9 +546,9 @@ e_0:
 
         For i = 1 To 3
             retval = serialComm.sendCommand("IR*")
-            instr_Renamed = Mid(retval, 1, 2)
-            If instr_Renamed = "IR" Then
-                setAddress = CShort(Str(Val("&h" & (Mid(retval, 3, 2)))))
+            field = Mid(retval, 1, 2)
+            If field = "IR" Then
+                address = CShort(Str(Val("&h" & (Mid(retval, 3, 2)))))
                 Exit For
             End If
         Next i
@@ -560,13 +560,13 @@ e_0:
         displayMessage("Calibrating Light Sensor (only when the light is powered)" & vbCrLf & "Wait 10 seconds for calibration to complete")
 
         cmd = "Wb0414FF"
-        retval = sendCommand(serialComm.appendFCS(setAddress, cmd))
+        retval = sendCommand(serialComm.appendFCS(address, cmd))
         ' Each poll sleeps 100 ms, so 100 polls take at least 10 seconds, which matches the wait
         ' time in the message above.
         For i = 1 To 100
             System.Threading.Thread.Sleep(100)
             System.Windows.Forms.Application.DoEvents()
-            retval = sendCommand(serialComm.appendFCS(setAddress, "RV$1"))
+            retval = sendCommand(serialComm.appendFCS(address, "RV$1"))
             If (retval.Length) > 10 Then
                 Dim mesg As String
                 ' This drops the first 6 characters and the last one. For a 20-character reply it
@@ -574,15 +574,15 @@ e_0:
                 mesg = Mid(retval, 7, retval.Length - 7)
                 displayMessage(mesg)
             End If
-            retval = sendCommand(serialComm.appendFCS(setAddress, "RR02"))
+            retval = sendCommand(serialComm.appendFCS(address, "RR02"))
             If retval = "" Then
                 noResponseMessage()
                 GoTo e_0
             End If
             ' Characters 6 and 7 of the reply are read as one hex status byte.
-            instr_Renamed = Mid(retval, 6, 2)
+            field = Mid(retval, 6, 2)
 
-            data = CShort(Str(Val("&h" & instr_Renamed)))
+            data = CShort(Str(Val("&h" & field)))
             ' Polling stops once status bit &H20 is set or bit &H10 is clear. If neither happens
             ' within 100 polls, the loop just ends and no completion message is shown.
             If Not (data And &H20) = 0 Or (data And &H10) = 0 Then

@@ -101,7 +101,7 @@ Friend Class BasicSetup
 	
 	Private Sub retrieveButton_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles retrieveButton.Click
 		Dim rspCmd As String
-		Dim cmd As String
+		Dim reply As String
 		Dim attempts As Short
 		Dim id As Short
 		Dim sv As String
@@ -143,14 +143,14 @@ Friend Class BasicSetup
 		End If
 		
 		' get light level & config
-		cmd = sendCommand(serialComm.appendFCS(id, "RXI000B08")) ' request Lamp & Hvst status, HoldingBright, User-set level, & Hi-Bright
-		If cmd = "" Then
+		reply = sendCommand(serialComm.appendFCS(id, "RXI000B08")) ' request Lamp & Hvst status, HoldingBright, User-set level, & Hi-Bright
+		If reply = "" Then
 			noResponseMessage()
 			Exit Sub
 		End If
 		' Fields in this reply are 4 hex digits each, one per register from 0x000B. A register
 		' starts at 7 + 4*(addr - 0x0B). For example, 0x0012 starts at 7 + 4*7 = 35.
-		sv = Mid(cmd, 7, 4)
+		sv = Mid(reply, 7, 4)
 		data = Val("&h" & sv)
 		' Any nonzero word at 0x000B counts as enabled, although the write below sends only 55AA
 		' or 0000.
@@ -160,7 +160,7 @@ Friend Class BasicSetup
 			mUseDayLiteHvst.Checked = False
 		End If
 		
-		sv = Mid(cmd, 15, 4)
+		sv = Mid(reply, 15, 4)
 		data = Val("&h" & sv)
 		' The vacancy word is signed 16-bit. Negative means motion turns the light on, and the
 		' absolute value is the timeout in seconds.
@@ -176,7 +176,7 @@ Friend Class BasicSetup
 		
 		
 		' Levels are in tenths of a percent, clamped to 0..1000. For example, 455 shows as "45.5".
-		sv = Mid(cmd, 23, 4)
+		sv = Mid(reply, 23, 4)
 		data = Val("&h" & sv)
 		If data > 1000 Then
 			data = 1000
@@ -187,7 +187,7 @@ Friend Class BasicSetup
 		mNoRTCVacancyLevel.Text = convInt2Float10th(data)
 		
 		
-		sv = Mid(cmd, 35, 4)
+		sv = Mid(reply, 35, 4)
 		data = Val("&h" & sv)
 		If data > 1000 Then
 			data = 1000
@@ -198,29 +198,29 @@ Friend Class BasicSetup
 		mUserSetLevel.Text = convInt2Float10th(data)
 		workBrightnessSlider.Value = data / 10
 		
-		cmd = sendCommand(serialComm.appendFCS(id, "RXI000302")) ' request fade times
-		If cmd = "" Then
+		reply = sendCommand(serialComm.appendFCS(id, "RXI000302")) ' request fade times
+		If reply = "" Then
 			noResponseMessage()
 			Exit Sub
 		End If
-		sv = Mid(cmd, 7, 4)
+		sv = Mid(reply, 7, 4)
 		data = Val("&h" & sv)
 		mFadeOnTime.Text = convInt2Float100th(data)
 		
-		sv = Mid(cmd, 11, 4)
+		sv = Mid(reply, 11, 4)
 		data = Val("&h" & sv)
 		mFadeOffTime.Text = convInt2Float100th(data)
 		
-		cmd = sendCommand(serialComm.appendFCS(id, "RXI005902")) ' request holding bright, & time
-		If cmd = "" Then
+		reply = sendCommand(serialComm.appendFCS(id, "RXI005902")) ' request holding bright, & time
+		If reply = "" Then
 			noResponseMessage()
 			Exit Sub
 		End If
-		sv = Mid(cmd, 7, 4)
+		sv = Mid(reply, 7, 4)
 		data = Val("&h" & sv)
 		mHoldingBrightness.Text = convInt2Float10th(data)
 		
-		sv = Mid(cmd, 11, 4)
+		sv = Mid(reply, 11, 4)
 		data = Val("&h" & sv)
 		mHoldingTime.Text = CStr(data)
 		

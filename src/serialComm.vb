@@ -231,15 +231,15 @@ Friend Class serialComm
 
     Function computeFCS(ByRef cmd As String) As Integer
         Dim FCS As Short
-        Dim len_Renamed As Short
+        Dim length As Short
         Dim i As Short
 
-        len_Renamed = Len(cmd)
+        length = Len(cmd)
         ' The frame check is the XOR of every character code, the first included. For "@01": 0x40
         ' Xor 0x30 Xor 0x31 = 0x41, sent as "41". cmd must not be empty, since Asc fails on an
         ' empty string.
         FCS = Asc(Mid(cmd, 1, 1))
-        For i = 2 To len_Renamed
+        For i = 2 To length
             FCS = FCS Xor Asc(Mid(cmd, i, 1))
         Next
 
