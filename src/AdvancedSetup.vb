@@ -58,22 +58,18 @@ Friend Class AdvancedSetup
     ''' command's. Callers test for "" or for a length under 4.
     ''' </summary>
     Private Function sendCommand(ByRef cmd As String)
-        Dim result As Object
-
         Dim retval As String
 
         retval = serialComm.sendCommand(cmd)
         If retval = "" Then
             noResponseMessage()
-            result = ""
+            sendCommand = ""
         ElseIf (Mid(retval, 1, 4) <> Mid(cmd, 1, 4)) Then
             displayMessage("Invalid response from Device!")
-            result = ""
+            sendCommand = ""
         Else
-            result = retval
+            sendCommand = retval
         End If
-
-        sendCommand = result
 
     End Function
 
@@ -109,7 +105,7 @@ Friend Class AdvancedSetup
             retval = serialComm.sendCommand("IR*")
             field = Mid(retval, 1, 2)
             If field = "IR" Then
-                address = CShort(Str(Val("&h" & (Mid(retval, 3, 2)))))
+                address = Val("&h" & Mid(retval, 3, 2))
                 GoTo e_1
             End If
         Next i
@@ -125,27 +121,27 @@ e_1:
         ' Each value is a 4-digit hex word at a fixed position in the reply. The words that are
         ' not read are skipped.
         field = Mid(retval, 7, 4)
-        data = CShort(Str(Val("&h" & field)))
+        data = Val("&h" & field)
         mMaxBrightness.Text = convInt2Float10th(data)
 
         field = Mid(retval, 11, 4)
-        data = CShort(Str(Val("&h" & field)))
+        data = Val("&h" & field)
         mDaylightDimMin.Text = convInt2Float10th(data)
 
         field = Mid(retval, 23, 4)
-        data = CShort(Str(Val("&h" & field)))
+        data = Val("&h" & field)
         mIndicatorMaxBright.Text = convInt2Float10th(data)
 
         field = Mid(retval, 35, 4)
-        data = CShort(Str(Val("&h" & field)))
+        data = Val("&h" & field)
         mP_Term.Text = convInt2Float100th(data)
 
         field = Mid(retval, 39, 4)
-        data = CShort(Str(Val("&h" & field)))
+        data = Val("&h" & field)
         mI_Term.Text = convInt2Float100th(data)
 
         field = Mid(retval, 51, 4)
-        data = CShort(Str(Val("&h" & field)))
+        data = Val("&h" & field)
         ' Str adds a leading space for values that are not negative, so 30 is shown as " 30".
         mNoRTCSWDly.Text = Str(data)
 
@@ -157,11 +153,11 @@ e_1:
         End If
 
         field = Mid(retval, 7, 4)
-        data = CShort(Str(Val("&h" & field)))
+        data = Val("&h" & field)
         mManualDimMin.Text = convInt2Float10th(data)
 
         field = Mid(retval, 15, 4)
-        data = CShort(Str(Val("&h" & field)))
+        data = Val("&h" & field)
         ' A stored 0 is shown as minLuxStr1. updateParameters turns that text back into 0.
         If data = 0 Then
             mOccOnMinLux.Text = minLuxStr1
@@ -171,7 +167,7 @@ e_1:
 
 
         field = Mid(retval, 23, 4)
-        data = CShort(Str(Val("&h" & field)))
+        data = Val("&h" & field)
         mOccOnMax.Text = convInt2Float10th(data)
 
         retval = sendCommand(serialComm.appendFCS(address, "RXI001001"))
@@ -180,7 +176,7 @@ e_1:
             GoTo e_0
         End If
         field = Mid(retval, 7, 4)
-        data = CShort(Str(Val("&h" & field)))
+        data = Val("&h" & field)
         mForceManualDuration.Text = Str(data)
 
         displayMessage("Successfully Retrieved Setup Data")
@@ -190,23 +186,19 @@ e_0:
     End Sub
 
     Function convInt2Float10th(ByVal data As Short) As String
-        Dim Result As String
         ' This turns tenths into text. For example, 123 becomes "12.3" and 5 becomes "0.5".
-        Result = Math.Truncate(data / 10) & "." & (data Mod 10)
-        convInt2Float10th = Result
+        convInt2Float10th = Math.Truncate(data / 10) & "." & (data Mod 10)
     End Function
     Function convInt2Float100th(ByVal data As Short) As String
-        Dim Result As String
         ' Division with / gives a Double, so each digit is truncated. For example, 105 becomes
         ' "1.05" and 1234 becomes "12.34".
-        Result = Math.Truncate(data / 100) & "." & Math.Truncate(data / 10 Mod 10) & Math.Truncate(data Mod 100 Mod 10)
-        convInt2Float100th = Result
+        convInt2Float100th = Math.Truncate(data / 100) & "." & Math.Truncate(data / 10 Mod 10) & Math.Truncate(data Mod 100 Mod 10)
     End Function
     Function getHexString2(ByRef data As Short)
         Dim hexStr As String, hexLen As Short
 
         hexStr = Hex(data)
-        hexLen = CShort(Len(hexStr))
+        hexLen = Len(hexStr)
 
 
         ' Pads a single hex digit to two. For example, 10 becomes "0A".
@@ -219,7 +211,7 @@ e_0:
         Dim hexStr As String, hexLen As Short, i As Object
 
         hexStr = Hex(data)
-        hexLen = CShort(Len(hexStr))
+        hexLen = Len(hexStr)
 
 
         ' Pads to at least four hex digits. For example, 255 becomes "FF" and then "00FF". Longer
@@ -271,7 +263,6 @@ e_0:
         Dim retval, cmd As String
         Dim high As Short
         Dim i As Short
-        Dim field As Object
         Dim address As Short
         Dim data As Integer
         Dim medium As Short
@@ -286,9 +277,8 @@ e_0:
 
         For i = 1 To 3
             retval = serialComm.sendCommand("IR*")
-            field = Mid(retval, 1, 2)
-            If field = "IR" Then
-                address = CShort(Str(Val("&h" & (Mid(retval, 3, 2)))))
+            If Mid(retval, 1, 2) = "IR" Then
+                address = Val("&h" & Mid(retval, 3, 2))
                 Exit For
             End If
         Next i
@@ -548,7 +538,7 @@ e_0:
             retval = serialComm.sendCommand("IR*")
             field = Mid(retval, 1, 2)
             If field = "IR" Then
-                address = CShort(Str(Val("&h" & (Mid(retval, 3, 2)))))
+                address = Val("&h" & Mid(retval, 3, 2))
                 Exit For
             End If
         Next i
@@ -582,7 +572,7 @@ e_0:
             ' Characters 6 and 7 of the reply are read as one hex status byte.
             field = Mid(retval, 6, 2)
 
-            data = CShort(Str(Val("&h" & field)))
+            data = Val("&h" & field)
             ' Polling stops once status bit &H20 is set or bit &H10 is clear. If neither happens
             ' within 100 polls, the loop just ends and no completion message is shown.
             If Not (data And &H20) = 0 Or (data And &H10) = 0 Then

@@ -237,11 +237,7 @@ Friend Class BasicSetup
 	''' </summary>
 	Function convInt2Float10th(ByVal data As Short) As String
 		
-		Dim fd As String
-		
-		fd = Math.Truncate(data / 10) & "." & data Mod 10
-		
-		convInt2Float10th = fd
+		convInt2Float10th = Math.Truncate(data / 10) & "." & data Mod 10
 	End Function
 	
 	''' <summary>
@@ -250,12 +246,7 @@ Friend Class BasicSetup
 	''' </summary>
 	Function convInt2Float100th(ByVal data As Short) As String
 		
-		Dim fd As String
-		
-		
-		fd = Math.Truncate(data / 100) & "." & Math.Truncate(data / 10 Mod 10) & Math.Truncate(CDec((data Mod 100 Mod 10)))
-		
-		convInt2Float100th = fd
+		convInt2Float100th = Math.Truncate(data / 100) & "." & Math.Truncate(data / 10 Mod 10) & Math.Truncate(data Mod 100 Mod 10)
 	End Function
 	
 	''' <summary>
@@ -334,7 +325,6 @@ Friend Class BasicSetup
 			Exit Sub
 		End If
 		Dim value As Short
-		Dim data As Short
 		Dim id As Short
 		Dim rspCmd As String
 		Dim cmd As String
@@ -385,7 +375,6 @@ Friend Class BasicSetup
 		Dim respCmd As String
 		Dim cmd As String
 		Dim id As Short
-		Dim lenString As Object
 		Dim attempts As Short
 		Dim data As Integer
 		
@@ -403,8 +392,7 @@ Friend Class BasicSetup
 		attempts = 1
 		Do 
 			respCmd = serialComm.sendCommand("IR*")
-			lenString = Mid(respCmd, 1, 2)
-			Select Case lenString
+			Select Case Mid(respCmd, 1, 2)
 				Case "IR"
 					id = Val("&h" & Mid(respCmd, 3, 2))
 					Exit Do
@@ -487,7 +475,7 @@ Friend Class BasicSetup
 		
 		cmd = "WXI000D01"
 		Try
-			data = CShort(System.Convert.ToString(mVacancyOffDly.Text))
+			data = CShort(mVacancyOffDly.Text)
             If data < 0 Then
                 displayErrorMessage("Vacancy Auto Dim Timeout should be >=0")
                 mVacancyOffDly.Select()

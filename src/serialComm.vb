@@ -250,7 +250,7 @@ Friend Class serialComm
     ''' <summary>
     ''' True only if the next byte read is 5; any other byte or a read timeout gives False.
     ''' </summary>
-    Private Function getCtrlE() As String
+    Private Function getCtrlE() As Boolean
 
         Dim answer As String
         On Error GoTo FAIL
